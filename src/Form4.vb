@@ -212,7 +212,7 @@ Touroku_Kanryou:
                 Case Is = "単語作成"
                     filename = "level_3.txt"
                 Case Is = "短文レベル"
-                    filename = "sentnce_1.txt"
+                    filename = "sentence_1.txt"
                 Case Is = "文章作成"
                     filename = "sentence_2.txt"
             End Select
