@@ -16,8 +16,22 @@ Module Helpers
         Return f
     End Function
 
-    ' A new current folder holding a copy of the shipped data files.
-    Public Sub UseTempData()
+    ' Each test starts in a new current folder holding a copy of the shipped data files, with the
+    ' stand-in's first voices and the drill's default options.
+    Public Sub Fresh()
+        UseTempData()
+        With Main()
+            .NumericUpDown1.Value = 0
+            .CheckBox1.Checked = False
+            .CheckBox5.Checked = False
+            .RadioButton1.Checked = True
+            .RadioButton3.Checked = True
+        End With
+        sapi_set("Haruka")
+        sapi_set_eng("Zira")
+    End Sub
+
+    Private Sub UseTempData()
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Path.Combine(folder, "data"))
         For Each file As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"))
