@@ -6,6 +6,7 @@ Module Module1
     Public saisei_D As String(,)
     Public blnSent_F As Boolean
     Public Sub s_Datain(ByVal myFile As String)
+        Dim sr As StreamReader = Nothing
         Try
 
             ' While a drill is running, the level list is not reloaded.
@@ -55,7 +56,6 @@ Module Module1
             Dim FilePath As String
             FilePath = l_sFolderP & "\data\" & l_sDataP
 
-            Dim sr As StreamReader = Nothing
             Dim Data As String
             Dim i As Integer = 0
 
@@ -89,6 +89,9 @@ Module Module1
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            ' A line with fewer than four fields jumps to the Catch above, so the reader is closed here too.
+            If sr Is Nothing = False Then sr.Close()
         End Try
     End Sub
 
@@ -191,6 +194,7 @@ Module Module1
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -277,6 +281,7 @@ Module Module1
             Form1.TextBox2.Text = myE
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub

@@ -30,7 +30,6 @@ Module Module2
         ' Both categories read the OneCore voice key, so token names and descriptions come from
         ' there, not from the default SAPI voice list.
         cat.SetID("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Speech_OneCore\Voices", False) 'ID
-        sapi.Priority = SVSFPurgeBeforeSpeak
         ' Volume resets to 100 on each start, while Speed_N keeps its value.
         myVolume = 100
     End Sub
@@ -39,7 +38,6 @@ Module Module2
         sapi2 = CreateObject("SAPI.SpVoice")
         cat2 = CreateObject("SAPI.SpObjectTokenCategory")
         cat2.SetID("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Speech_OneCore\Voices", False) 'ID
-        sapi2.Priority = SVSFPurgeBeforeSpeak
         myVolume_eng = 100
     End Sub
     '   日本語音声　TTSの指定（オブジェクト（アンドロイドタブレット用とdeskTop用）の準備確認）
@@ -76,9 +74,10 @@ Module Module2
         Try
             sapi.rate = Speed_N
             sapi.volume = myVolume
-            ' Flag 1 makes Speak return at once; the loop below pumps window messages and polls
+            ' Flag 1 makes Speak return at once, after SVSFPurgeBeforeSpeak has dropped any speech still
+            ' queued on this voice; the loop below pumps window messages and polls
             ' WaitUntilDone every 10 ms, so the form stays responsive until the speech ends.
-            sapi.Speak(onsei, 1)
+            sapi.Speak(onsei, 1 Or SVSFPurgeBeforeSpeak)
             Do
                 Application.DoEvents()
             Loop While Not sapi.WaitUntilDone(10)
@@ -91,7 +90,7 @@ Module Module2
         Try
             sapi2.rate = Speed_N_Eng
             sapi2.volume = myVolume_eng
-            sapi2.Speak(onsei, 1)
+            sapi2.Speak(onsei, 1 Or SVSFPurgeBeforeSpeak)
             Do
                 Application.DoEvents()
             Loop While Not sapi2.WaitUntilDone(10)
@@ -191,7 +190,7 @@ Module Module2
         Try
             sapi.rate = Speed_N
             sapi.volume = myVolume
-            sapi.Speak(onsei, 1)
+            sapi.Speak(onsei, 1 Or SVSFPurgeBeforeSpeak)
             Do
                 Application.DoEvents()
             Loop While Not sapi.WaitUntilDone(10)
@@ -204,7 +203,7 @@ Module Module2
         Try
             sapi2.rate = Speed_N_Eng
             sapi2.volume = myVolume_eng
-            sapi2.Speak(onsei, 1)
+            sapi2.Speak(onsei, 1 Or SVSFPurgeBeforeSpeak)
             Do
                 Application.DoEvents()
             Loop While Not sapi2.WaitUntilDone(10)
@@ -227,7 +226,7 @@ Module Module2
 
             ' Rate and volume are not set here; the values from the last English speech call
             ' remain.
-            sapi2.Speak(strHatsuen, 1)
+            sapi2.Speak(strHatsuen, 1 Or SVSFPurgeBeforeSpeak)
             Do
                 Application.DoEvents()
             Loop While Not sapi2.WaitUntilDone(10)
@@ -256,7 +255,7 @@ Module Module2
                 ' oneNihon maps only lowercase a to z and space; any other character gives an
                 ' empty reading.
                 hatuon = oneNihon(Mid(strEnglish, i, 1))
-                sapi.Speak(hatuon, 1)
+                sapi.Speak(hatuon, 1 Or SVSFPurgeBeforeSpeak)
                 Do
                     Application.DoEvents()
                 Loop While Not sapi.WaitUntilDone(10)

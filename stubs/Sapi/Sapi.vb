@@ -6,7 +6,6 @@ Imports System.Runtime.InteropServices
 
 <ProgId("SAPI.SpVoice")>
 Public Class SpVoice
-    Public Property Priority As Integer
     Public Property Rate As Integer
     Public Property Volume As Integer = 100
     Public Property Voice As SpObjectToken
