@@ -99,7 +99,7 @@ Module Module2
         End Try
     End Sub
     Public Sub s_Koe_Hyoji()  '日本語の名前を表示
-        Dim langThai As String
+        Dim voiceDescription As String
         With My.Forms.Form3
             ' Clear removes the columns as well as the items, so both columns are added again.
             .ListView1.Clear()
@@ -109,12 +109,12 @@ Module Module2
         Dim cnt As Int16 = 0
         Dim token
         For Each token In cat.EnumerateTokens  '' EnumerateTokens method with 1 or 2 parameter(s)
-            langThai = token.GetDescription
-            If langThai.Contains("Japanese") Or langThai.Contains("Japan") Then
+            voiceDescription = token.GetDescription
+            If voiceDescription.Contains("Japanese") Or voiceDescription.Contains("Japan") Then
                 ' The description must contain a hyphen, or index 1 is out of range. Example:
                 ' "Voice - Japanese (Japan)" gives " Japanese (Japan)", and removing spaces lists
                 ' "Japanese(Japan)".
-                Dim tmpHantei As String() = Split(langThai, "-")
+                Dim tmpHantei As String() = Split(voiceDescription, "-")
                 tmpHantei(1) = Replace(tmpHantei(1), " ", "")
                 My.Forms.Form3.ListView1.Items.Add(token.GetAttribute("Name")) 'と解釈して名前登録
                 ' cnt is the index of the row just added; it starts at 0 because Clear emptied the
@@ -126,13 +126,13 @@ Module Module2
     End Sub
     '音声モジュールの検出ここから -------------------
     Public Sub start_Koe() 'うっかり　何もないとき
-        Dim langThai As String
+        Dim voiceDescription As String
         Dim token
         For Each token In cat.EnumerateTokens  '' EnumerateTokens method with 1 or 2 parameter(s)
-            langThai = token.GetDescription
+            voiceDescription = token.GetDescription
             ' The first Japanese voice enumerated becomes the default and is written to
             ' My.Settings; the message below shows only when none is found.
-            If langThai.Contains("Japanese") Or langThai.Contains("Japan") Then
+            If voiceDescription.Contains("Japanese") Or voiceDescription.Contains("Japan") Then
                 myKoe_name = token.GetAttribute("Name")
                 My.Settings.myKoeSet = token.GetAttribute("Name")
                 Exit Sub
@@ -142,13 +142,13 @@ Module Module2
     End Sub
     'english-------------------------------
     Public Sub start_koe_eng() 'うっかり　何もないとき　音声の何もないときは　おおざっぱに探すしかないか
-        Dim langThai As String
+        Dim voiceDescription As String
         Dim token
         For Each token In cat2.EnumerateTokens  '' EnumerateTokens method with 1 or 2 parameter(s)
-            langThai = token.GetDescription
+            voiceDescription = token.GetDescription
             ' Any voice whose description does not mention Japan counts as the foreign voice; the
             ' first one enumerated is taken.
-            If Not (langThai.Contains("Japanese") Or langThai.Contains("Japan")) Then
+            If Not (voiceDescription.Contains("Japanese") Or voiceDescription.Contains("Japan")) Then
                 myKoe_name_Eng = token.GetAttribute("Name")
                 My.Settings.mykoeSet_Eng = token.GetAttribute("Name")
                 Exit Sub
@@ -158,7 +158,7 @@ Module Module2
     End Sub
     ' 英語--name表示
     Public Sub spi_koe_hyoji_eng()  '外国語の名前を表示
-        Dim langThai As String
+        Dim voiceDescription As String
         With My.Forms.Form3
             .ListView2.Clear()
             .ListView2.Columns.Add("声名", 200, HorizontalAlignment.Left)
@@ -167,10 +167,10 @@ Module Module2
         Dim cnt As Integer = My.Forms.Form3.ListView2.Items.Count
         Dim token
         For Each token In cat2.EnumerateTokens  '' EnumerateTokens method with 1 or 2 parameter(s)
-            langThai = token.GetDescription
-            If Not (langThai.Contains("Japanese") Or langThai.Contains("Japan")) Then
+            voiceDescription = token.GetDescription
+            If Not (voiceDescription.Contains("Japanese") Or voiceDescription.Contains("Japan")) Then
                 ' Same hyphen rule as the Japanese list; a description without "-" throws here.
-                Dim tmpHantei As String() = Split(langThai, "-")
+                Dim tmpHantei As String() = Split(voiceDescription, "-")
                 tmpHantei(1) = Replace(tmpHantei(1), " ", "")
                 My.Forms.Form3.ListView2.Items.Add(token.GetAttribute("Name")) 'と解釈して名前登録
                 My.Forms.Form3.ListView2.Items(cnt).SubItems.Add(tmpHantei(1)) 'と解釈して名前登録
