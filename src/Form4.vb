@@ -94,7 +94,6 @@ Public Class Form4
             Dim datafile As String = folder + "\data\hpdata.txt"
             Dim sr As StreamWriter = Nothing
             Dim st As String = ""
-            Dim no As String = ""
             ' The file is overwritten, not appended.
             sr = New StreamWriter(datafile, False, System.Text.Encoding.GetEncoding("shift_jis"))
             ' TextBox4 is written first so that hp_data_Load reads it back as the first line.
@@ -224,7 +223,6 @@ Touroku_Kanryou:
             Dim datafile As String = folder + "\data\" + filename
             Dim sr As StreamWriter = Nothing
             Dim st As String = ""
-            Dim no As String = ""
             sr = New StreamWriter(datafile, False, System.Text.Encoding.GetEncoding("shift_jis"))
 
             ' The Int16 counter overflows past 32767 entries.
