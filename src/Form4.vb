@@ -92,21 +92,21 @@ Public Class Form4
 
             'HPデータファイルの保存
             Dim datafile As String = folder + "\data\hpdata.txt"
-            Dim sr As StreamWriter = Nothing
+            Dim sw As StreamWriter = Nothing
             Dim st As String = ""
             ' The file is overwritten, not appended.
-            sr = New StreamWriter(datafile, False, System.Text.Encoding.GetEncoding("shift_jis"))
+            sw = New StreamWriter(datafile, False, System.Text.Encoding.GetEncoding("shift_jis"))
             ' TextBox4 is written first so that hp_data_Load reads it back as the first line.
             st = TextBox4.Text + System.Environment.NewLine
             For i As Int16 = 0 To ListBox1.Items.Count - 1
                 st = st + ListBox1.Items.Item(i).ToString & System.Environment.NewLine
             Next
 
-            sr.Write(st)
+            sw.Write(st)
 
-            If Not sr Is Nothing Then
-                sr.Close()
-                sr.Dispose()
+            If Not sw Is Nothing Then
+                sw.Close()
+                sw.Dispose()
             End If
 
 
@@ -221,9 +221,9 @@ Touroku_Kanryou:
 
             '要素データファイルの保存
             Dim datafile As String = folder + "\data\" + filename
-            Dim sr As StreamWriter = Nothing
+            Dim sw As StreamWriter = Nothing
             Dim st As String = ""
-            sr = New StreamWriter(datafile, False, System.Text.Encoding.GetEncoding("shift_jis"))
+            sw = New StreamWriter(datafile, False, System.Text.Encoding.GetEncoding("shift_jis"))
 
             ' The Int16 counter overflows past 32767 entries.
             For i As Int16 = 0 To UBound(sinDatas, 2)
@@ -231,11 +231,11 @@ Touroku_Kanryou:
                 ' rows 2 and 3 give the line "Hello###こんにちは".
                 st = st + sinDatas(1, i) & "#" & sinDatas(2, i) & "#" & sinDatas(3, i) & "#" & sinDatas(4, i) & System.Environment.NewLine
             Next
-            sr.Write(st)
+            sw.Write(st)
 
-            If Not sr Is Nothing Then
-                sr.Close()
-                sr.Dispose()
+            If Not sw Is Nothing Then
+                sw.Close()
+                sw.Dispose()
             End If
 
         Catch ex As Exception
