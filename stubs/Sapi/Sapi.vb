@@ -1,9 +1,6 @@
 ' Stand-in for Windows' SAPI speech engine (SAPI.SpVoice, SAPI.SpObjectTokenCategory), found by the
 ' program's CreateObject calls off Windows. It speaks nothing: each Speak writes one line to standard
 ' output, "[voice name] text". Its voices are read from voices.txt beside this assembly.
-Imports System.IO
-Imports System.Runtime.InteropServices
-
 <ProgId("SAPI.SpVoice")>
 Public Class SpVoice
     Public Property Rate As Integer
